@@ -10,6 +10,7 @@ Public Class Form1
                         Select emp.FirstName, t.TerritoryDescription
                         Order By FirstName
             ' O trecho da consulta a seguir é responsável por exibir os dados no ListBox
+            lstDados.Items.Clear()
             For Each tmp In query
                 lstDados.Items.Add(tmp.FirstName & " => " & tmp.TerritoryDescription)
             Next
@@ -22,6 +23,7 @@ Public Class Form1
                         Select t.TerritoryDescription, emp.FirstName
                         Order By TerritoryDescription
             ' O trecho da consulta a seguir é responsável por exibir os dados no ListBox
+            lstDados.Items.Clear()
             For Each tmp In query
                 lstDados.Items.Add(tmp.TerritoryDescription & " => " & tmp.FirstName)
             Next
@@ -34,6 +36,7 @@ Public Class Form1
             ' data that is already fetched. The string must match the navigation property name,
             ' and a mismatch fails only at run time.
             Dim query = From emp In context.Employees.Include("Territories")
+            lstDados.Items.Clear()
             For Each tmp In query
                 lstDados.Items.Add(tmp.FirstName)
                 For Each t In tmp.Territories
@@ -46,6 +49,7 @@ Public Class Form1
     Private Sub btnExibirTerritoriesEmployees2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExibirTerritoriesEmployees2.Click
         Using context As New NorthwindEntities
             Dim query = From t In context.Territories.Include("Employees")
+            lstDados.Items.Clear()
             For Each tmp In query
                 ' Unlike the flat list, a territory with no employees still shows its heading
                 ' line.
