@@ -54,8 +54,8 @@ Public Class Form1
                 ' Unlike the flat list, a territory with no employees still shows its heading
                 ' line.
                 lstDados.Items.Add(tmp.TerritoryDescription)
-                For Each t In tmp.Employees
-                    lstDados.Items.Add("    => " & t.FirstName)
+                For Each emp In tmp.Employees
+                    lstDados.Items.Add("    => " & emp.FirstName)
                 Next
             Next
         End Using
